@@ -52,16 +52,14 @@ Public Class LoginForm1
             frmStart.mnuTest.Visible = False
             frmStart.Label1.Visible = True
             frmStart.Label2.Visible = True
-            Me.Hide()
-            frmStart.ShowDialog()
+            ShowStart()
 
         ElseIf txtName.Text = "supervisor" And txtPass.Text = "<ADMIN_PASSWORD_3>" Then
             frmStart.mnuReg.Visible = True
             frmStart.mnuTest.Visible = False
             frmStart.Label1.Visible = True
             frmStart.Label2.Visible = True
-            Me.Hide()
-            frmStart.ShowDialog()
+            ShowStart()
         Else
             Con.Open()
 
@@ -190,10 +188,9 @@ Public Class LoginForm1
                     Con.Close()
                 End If
 
-                Me.Hide()
                 frmStart.Label1.Visible = False
                 frmStart.Label2.Visible = False
-                frmStart.ShowDialog()
+                ShowStart()
             Else
                 Dr.Close()
                 Con.Close()
@@ -204,6 +201,12 @@ Public Class LoginForm1
             End If
 
         End If
+    End Sub
+
+    ' LoginForm1 leaves for the start screen; LoginForm2, the dialog over it, only closes.
+    Protected Overridable Sub ShowStart()
+        Me.Hide()
+        frmStart.ShowDialog()
     End Sub
 
 End Class
