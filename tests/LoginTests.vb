@@ -69,6 +69,8 @@ Public Class LoginTests
                          Assert.True(login.btnOk.Enabled)
                          login.txtName.Text = ""
                          Assert.False(login.btnOk.Enabled)
+                         login.txtName.Focus()
+                         login.txtPass.Select(2, 0)
                          login.txtPass.Focus()
                          Assert.Equal(6, login.txtPass.SelectionLength)
                      End Sub)
