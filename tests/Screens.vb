@@ -94,32 +94,31 @@ Module Screens
         Return Activator.CreateInstance(GetType(Global.BrileNor.LoginForm1).Assembly.GetType("System.Data.OleDb." & name), arguments)
     End Function
 
-    ''' <summary>The learner's saved row for a test: "mytest myslno score".</summary>
-    Function Saved(ByVal table As String, ByVal user As String, ByVal test As String) As String
-        Dim con As Object = Program("OleDbConnection", "Data Source=BrileNor.mdb;")
+    ''' <summary>A command on the database, its values bound in order.</summary>
+    Private Function Command(ByVal sql As String, ByVal values As Object()) As Object
         Dim cmd As Object = Program("OleDbCommand")
-        cmd.Connection = con
-        cmd.CommandText = "select * from " & table & " where username=? and test=?"
-        cmd.Parameters.AddWithValue("", user)
-        cmd.Parameters.AddWithValue("", test)
-        con.Open()
-        Dim row As Object = cmd.ExecuteReader()
-        row.Read()
-        Saved = row("mytest") & " " & row("myslno") & " " & row("score")
-        con.Close()
-    End Function
-
-    Sub Execute(ByVal sql As String, ByVal ParamArray values As Object())
-        Dim con As Object = Program("OleDbConnection", "Data Source=BrileNor.mdb;")
-        Dim cmd As Object = Program("OleDbCommand")
-        cmd.Connection = con
+        cmd.Connection = Program("OleDbConnection", "Data Source=BrileNor.mdb;")
         cmd.CommandText = sql
         For Each value As Object In values
             cmd.Parameters.AddWithValue("", value)
         Next
-        con.Open()
+        cmd.Connection.Open()
+        Return cmd
+    End Function
+
+    ''' <summary>The learner's saved row for a test: "mytest myslno score".</summary>
+    Function Saved(ByVal table As String, ByVal user As String, ByVal test As String) As String
+        Dim cmd As Object = Command("select * from " & table & " where username=? and test=?", {user, test})
+        Dim row As Object = cmd.ExecuteReader()
+        row.Read()
+        Saved = row("mytest") & " " & row("myslno") & " " & row("score")
+        cmd.Connection.Close()
+    End Function
+
+    Sub Execute(ByVal sql As String, ByVal ParamArray values As Object())
+        Dim cmd As Object = Command(sql, values)
         cmd.ExecuteNonQuery()
-        con.Close()
+        cmd.Connection.Close()
     End Sub
 
     ''' <summary>A learner whose saved test is Test1, at the given question and score in every section.</summary>
