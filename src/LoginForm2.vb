@@ -14,7 +14,11 @@ Public Class LoginForm2
         My.Forms.frmQnmop = Nothing
     End Sub
 
+    ' Each Logout shows this same dialog again, so it is left empty for the next user.
     Protected Overrides Sub ShowStart()
+        txtName.Text = ""
+        txtPass.Text = ""
+        txtName.Select()
         Me.Close()
     End Sub
 

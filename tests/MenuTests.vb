@@ -64,6 +64,7 @@ Public Class MenuTests
                          AddLearner(2, "ben", "Ben Learner", 3, 1)
                          Dim afterBen As String = ""
                          Dim regAfterAdmin As Boolean
+                         Dim secondLogout As String = ""
                          Play(Sub() Login(Forms.LoginForm1, "anna", "secret"),
                               Sub() Forms.frmStart.mnuSyrato.PerformClick(),
                               Sub() Forms.frmQuestions.Close(),
@@ -76,12 +77,18 @@ Public Class MenuTests
                                   Next
                                   Forms.frmStart.mnuLogout.PerformClick()
                               End Sub,
-                              Sub() Login(Forms.LoginForm2, Admin, AdminPassword),
+                              Sub()
+                                  With Forms.LoginForm2
+                                      secondLogout = .txtName.Text & "|" & .txtPass.Text & "|" & .btnOk.Enabled & "|" & .ActiveControl.Name
+                                  End With
+                                  Login(Forms.LoginForm2, Admin, AdminPassword)
+                              End Sub,
                               Sub()
                                   regAfterAdmin = Forms.frmStart.mnuReg.Visible
                                   Forms.frmStart.Close()
                               End Sub)
                          Assert.Equal("True True" & String.Concat(Enumerable.Repeat(" | Ben Learner 3 1", 5)), afterBen)
+                         Assert.Equal("||False|txtName", secondLogout)
                          Assert.True(regAfterAdmin)
                      End Sub)
     End Sub
