@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 Public Class LoginForm1
-    Dim Con As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\Zendatix\SYRATO Test\BrileNor.mdb; Jet OLEDB:Database Password=<DB_PASSWORD>;")
+    Dim Con As New OleDbConnection(ConfigurationManager.ConnectionStrings("BrileNor").ConnectionString)
     Dim Cmd As New OleDbCommand
 
     Dim Dr As OleDbDataReader
@@ -47,14 +47,16 @@ Public Class LoginForm1
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
-        If txtName.Text = "quizadmin" And txtPass.Text = "<ADMIN_PASSWORD_1>" Or txtName.Text = "supervisor" And txtPass.Text = "<ADMIN_PASSWORD_2>" Then
+        ' The admin logins are the program's settings (App.config, BrileNor.exe.config beside the program).
+        Dim Setting As Specialized.NameValueCollection = ConfigurationManager.AppSettings
+        If txtName.Text = Setting("AdminName1") And txtPass.Text = Setting("AdminPassword1") Or txtName.Text = Setting("AdminName2") And txtPass.Text = Setting("AdminPassword2") Then
             frmStart.mnuReg.Visible = True
             frmStart.mnuTest.Visible = False
             frmStart.Label1.Visible = True
             frmStart.Label2.Visible = True
             ShowStart()
 
-        ElseIf txtName.Text = "supervisor" And txtPass.Text = "<ADMIN_PASSWORD_3>" Then
+        ElseIf txtName.Text = Setting("AdminName3") And txtPass.Text = Setting("AdminPassword3") Then
             frmStart.mnuReg.Visible = True
             frmStart.mnuTest.Visible = False
             frmStart.Label1.Visible = True

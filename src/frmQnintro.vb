@@ -9,7 +9,7 @@ Public Class frmQnintro
     ''' This one connection is shared by every handler. Each handler opens it and must close it
     ''' again, because OleDbConnection.Open throws if the connection is already open.
     ''' </summary>
-    Dim Con As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\Zendatix\SYRATO Test\BrileNor.mdb; Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+    Dim Con As New OleDbConnection(ConfigurationManager.ConnectionStrings("BrileNor").ConnectionString)
     Dim Cmd As New OleDbCommand
     Dim Dr As OleDbDataReader
     Private Sub frmQnintro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

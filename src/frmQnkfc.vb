@@ -3,8 +3,7 @@
 ''' Every query opens the shared connection and closes it again before the handler moves on.
 ''' </summary>
 Public Class frmQnkfc
-   Dim Con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\Zendatix\SYRATO Test\BrileNor.mdb; " & _
-                   "Jet OLEDB:Database Password=<database-password>;")
+   Dim Con As New OleDb.OleDbConnection(ConfigurationManager.ConnectionStrings("BrileNor").ConnectionString)
    Dim Cmd As New OleDb.OleDbCommand
    Dim Dr As OleDb.OleDbDataReader
 

@@ -4,8 +4,7 @@ Public Class frmQnmop
     ''' One connection is shared by every handler. Each step opens it and closes it again before the
     ''' next Open, because opening a connection that is already open throws.
     ''' </summary>
-    Dim Con As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
-       "Data Source=C:\Zendatix\SYRATO Test\BrileNor.mdb; Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+    Dim Con As New OleDbConnection(ConfigurationManager.ConnectionStrings("BrileNor").ConnectionString)
     Dim Cmd As New OleDbCommand
     Dim Dr As OleDbDataReader
 

@@ -5,7 +5,7 @@ Public Class frmQuestions
     ''' One connection, command and reader serve every handler. Each query opens the connection and
     ''' closes it before the next Open, since opening a connection that is already open throws.
     ''' </summary>
-    Dim Con As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\Zendatix\SYRATO Test\BrileNor.mdb; Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+    Dim Con As New OleDbConnection(ConfigurationManager.ConnectionStrings("BrileNor").ConnectionString)
     Dim Cmd As New OleDbCommand
     Dim Dr As OleDbDataReader
 

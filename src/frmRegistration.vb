@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 Public Class frmRegistration
-    Dim Con As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\Zendatix\SYRATO Test\BrileNor.mdb; Jet OLEDB:Database Password=<DB_PASSWORD>;")
+    Dim Con As New OleDbConnection(ConfigurationManager.ConnectionStrings("BrileNor").ConnectionString)
     Dim Cmd As New OleDbCommand
 
     Dim Dr As OleDbDataReader

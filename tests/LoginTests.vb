@@ -56,6 +56,36 @@ Public Class LoginTests
                              Assert.Equal("True False True True", shown)
                          Next
                      End Sub)
+        ' The admin logins are the program's settings: a password changed there replaces the old one.
+        Dim settings As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(settings, IO.File.ReadAllText(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile).Replace("&lt;ADMIN_PASSWORD_1&gt;", "changed"))
+        Dim program As AppDomain = AppDomain.CreateDomain("settings", Nothing, New AppDomainSetup With {.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory, .ConfigurationFile = settings})
+        Try
+            program.DoCallBack(AddressOf AdminLoginsWithAChangedPassword)
+            Assert.Equal("Invalid Username / Password True", program.GetData("shown"))
+        Finally
+            AppDomain.Unload(program)
+            IO.File.Delete(settings)
+        End Try
+    End Sub
+
+    ''' <summary>In the program's own domain: the old password's message, and whether the new one shows the Reg menu.</summary>
+    Private Shared Sub AdminLoginsWithAChangedPassword()
+        OnNewScreens(Sub()
+                         Dim message As String = ""
+                         Dim regMenu As Boolean
+                         Play(Sub() Login(Forms.LoginForm1, "quizadmin", "<ADMIN_PASSWORD_1>"),
+                              Sub()
+                                  message = Application.OpenForms.Cast(Of Form)().Last().Text
+                                  Answer(DialogResult.OK)
+                              End Sub,
+                              Sub() Login(Forms.LoginForm1, "quizadmin", "changed"),
+                              Sub()
+                                  regMenu = Forms.frmStart.Visible And Forms.frmStart.mnuReg.Visible
+                                  Answer(DialogResult.OK)
+                              End Sub)
+                         AppDomain.CurrentDomain.SetData("shown", message & " " & regMenu)
+                     End Sub)
     End Sub
 
     <Fact>
