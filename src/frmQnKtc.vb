@@ -320,8 +320,9 @@ Public Class frmQnktc
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        ' On question 1 there is nothing to clear, so no prompt is shown.
-        If lblQnNo.Text = 1 Then
+        ' On question 1 with nothing answered yet (the saved position is still 1) there is nothing
+        ' to clear, so no prompt is shown.
+        If lblQnNo.Text = 1 And lblMySlNo.Text = "1" Then
         Else
             Dim y As String
             y = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")

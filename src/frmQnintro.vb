@@ -348,9 +348,9 @@ Public Class frmQnintro
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        ' Clearing is offered only after the first question. Answering No or Cancel leaves both
-        ' the data and the screen unchanged.
-        If lblQnNo.Text <> 1 Then
+        ' Clearing is offered once question 1 is answered (the saved position is past 1). Answering
+        ' No or Cancel leaves both the data and the screen unchanged.
+        If lblQnNo.Text <> 1 Or lblMySlNo.Text <> "1" Then
             Dim reply As String
             reply = MsgBox("It will clear the current Test and start from first Question." & Chr(10) & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
             If reply = vbYes Then

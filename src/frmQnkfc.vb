@@ -329,8 +329,9 @@ Public Class frmQnkfc
    End Sub
 
    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-      ' Clear is not offered on the first question, since there is nothing to reset.
-      If Not lblQnNo.Text = 1 Then
+      ' Clear is not offered on the first question before it is answered, since there is nothing
+      ' to reset.
+      If Not (lblQnNo.Text = 1 And lblMySlNo.Text = "1") Then
          Dim Question As String
          Question = MsgBox("It will clear the current Test and start from first Question." & Chr(10) & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
          ' Only Yes resets the test. No and Cancel leave the saved progress unchanged.

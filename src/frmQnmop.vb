@@ -353,8 +353,9 @@ Public Class frmQnmop
     ''' Resets the current test's saved position to 1 and score to 0, then reloads question 1.
     ''' </summary>
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        ' Clearing is offered only away from question 1. The comparison is numeric.
-        If lblQnNo.Text <> 1 Then
+        ' Clearing is offered away from question 1, or once it is answered (the saved position is
+        ' past 1). The comparison with lblQnNo is numeric.
+        If lblQnNo.Text <> 1 Or lblMySlNo.Text <> "1" Then
             Dim msg As String
             msg = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
             ' 6 is the Yes result. No and Cancel leave the test unchanged.
