@@ -63,6 +63,8 @@ Public Class LoginForm1
             frmStart.Label2.Visible = True
             ShowStart()
         Else
+            ' Closed first: a login that failed may have left it open, and Open would throw.
+            Con.Close()
             Con.Open()
 
             Cmd.Connection = Con

@@ -78,6 +78,8 @@ Public Class frmQnktc
         ElseIf RadioD.Checked = True Then
             x = RadioD.Text
         End If
+        ' Closed first: a handler that failed may have left it open, and Open would throw.
+        Con.Close()
         Con.Open()
         Cmd.Connection = Con
         Cmd.CommandText = "select * from QnKTC where test=? and qnno=?"
@@ -234,6 +236,8 @@ Public Class frmQnktc
             RadioC.Checked = False
             RadioD.Checked = False
 
+            ' Closed first: a handler that failed may have left it open, and Open would throw.
+            Con.Close()
             Con.Open()
             Cmd.Connection = Con
             Cmd.CommandText = "select * from QnKTC where test=? and qnno=?"
@@ -328,6 +332,8 @@ Public Class frmQnktc
             y = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
             ' 6 is the Yes result of MsgBox. No and Cancel both leave the test unchanged.
             If y = 6 Then
+                ' Closed first: a handler that failed may have left it open, and Open would throw.
+                Con.Close()
                 Con.Open()
                 Cmd.Connection = Con
                 ' Only the current test's row is reset. Other tests keep their saved question and

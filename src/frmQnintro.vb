@@ -88,6 +88,8 @@ Public Class frmQnintro
             ans1 = RadioD.Text
         End If
        
+        ' Closed first: a handler that failed may have left it open, and Open would throw.
+        Con.Close()
         Con.Open()
         Cmd.Connection = Con
         Cmd.Parameters.Clear()
@@ -261,6 +263,8 @@ Public Class frmQnintro
             RadioB.Checked = False
             RadioC.Checked = False
             RadioD.Checked = False
+            ' Closed first: a handler that failed may have left it open, and Open would throw.
+            Con.Close()
             Con.Open()
             Cmd.Connection = Con
             Cmd.Parameters.Clear()
@@ -354,6 +358,8 @@ Public Class frmQnintro
             Dim reply As String
             reply = MsgBox("It will clear the current Test and start from first Question." & Chr(10) & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
             If reply = vbYes Then
+                ' Closed first: a handler that failed may have left it open, and Open would throw.
+                Con.Close()
                 Con.Open()
                 Cmd.Connection = Con
                 Cmd.Parameters.Clear()

@@ -83,6 +83,8 @@ Public Class frmQnkfc
          Response = RadioD.Text
       End If
 
+      ' Closed first: a handler that failed may have left it open, and Open would throw.
+      Con.Close()
       Con.Open()
       Cmd.Connection = Con
       Cmd.CommandText = "select * from QnKFC where test=? and qnno=?"
@@ -239,6 +241,8 @@ Public Class frmQnkfc
          RadioC.Checked = False
          RadioD.Checked = False
 
+         ' Closed first: a handler that failed may have left it open, and Open would throw.
+         Con.Close()
          Con.Open()
          Cmd.Connection = Con
 
@@ -336,6 +340,8 @@ Public Class frmQnkfc
          Question = MsgBox("It will clear the current Test and start from first Question." & Chr(10) & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
          ' Only Yes resets the test. No and Cancel leave the saved progress unchanged.
          If Question = vbYes Then
+            ' Closed first: a handler that failed may have left it open, and Open would throw.
+            Con.Close()
             Con.Open()
             Cmd.Connection = Con
             Cmd.CommandText = "update ScoreKfc set myslno=1,score=0 where slno=? and username=? and test=? "

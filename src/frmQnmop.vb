@@ -87,6 +87,8 @@ Public Class frmQnmop
             answerGiven = RadioD.Text
         End If
 
+        ' Closed first: a handler that failed may have left it open, and Open would throw.
+        Con.Close()
         Con.Open()
         Cmd.Connection = Con
         Cmd.CommandText = "select * from QnMOP where test=? and qnno=?"
@@ -254,6 +256,8 @@ Public Class frmQnmop
             RadioC.Checked = False
             RadioD.Checked = False
 
+            ' Closed first: a handler that failed may have left it open, and Open would throw.
+            Con.Close()
             Con.Open()
             Cmd.Connection = Con
             Cmd.CommandText = "select * from QnMOP where test=? and qnno=?"
@@ -360,6 +364,8 @@ Public Class frmQnmop
             msg = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
             ' 6 is the Yes result. No and Cancel leave the test unchanged.
             If msg = 6 Then
+                ' Closed first: a handler that failed may have left it open, and Open would throw.
+                Con.Close()
                 Con.Open()
                 Cmd.Connection = Con
                 Cmd.CommandText = "update ScoreMop set myslno=1,score=0 where slno=? and username=? and test=? "

@@ -93,6 +93,8 @@ Public Class frmQuestions
             Ans = RadioD.Text
         End If
         'assign the correct answer to variable QnAns
+        ' Closed first: a handler that failed may have left it open, and Open would throw.
+        Con.Close()
         Con.Open()
         Cmd.Connection = Con
         Cmd.CommandText = "select * from Questions where test=? and qnno=?"
@@ -272,6 +274,8 @@ Public Class frmQuestions
             RadioD.Checked = False
 
 
+            ' Closed first: a handler that failed may have left it open, and Open would throw.
+            Con.Close()
             Con.Open()
             Cmd.Connection = Con
             Cmd.CommandText = "select * from Questions where test=? and qnno=?"
@@ -371,6 +375,8 @@ Public Class frmQuestions
             ' Cancel change nothing.
             Dim A As String = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
             If A = 6 Then
+                ' Closed first: a handler that failed may have left it open, and Open would throw.
+                Con.Close()
                 Con.Open()
                 Cmd.Connection = Con
                 ' Only the selected test's row is reset. Other tests keep their saved question and

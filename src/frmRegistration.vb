@@ -15,6 +15,8 @@ Public Class frmRegistration
     End Sub
 
     Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
+        ' Closed first: a registration that failed may have left it open, and Open would throw.
+        Con.Close()
         Con.Open()
         Cmd.Connection = Con
         Cmd.CommandText = "insert into username (username, password, name) values (?, ?, ?)"
