@@ -68,15 +68,15 @@ Public Class frmQnktc
 
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
         ' x is set only when an option is checked. btnGo is enabled only while one is checked.
-        Dim x, y As String
+        Dim Response, CorrectAnswer As String
         If RadioA.Checked = True Then
-            x = RadioA.Text
+            Response = RadioA.Text
         ElseIf RadioB.Checked = True Then
-            x = RadioB.Text
+            Response = RadioB.Text
         ElseIf RadioC.Checked = True Then
-            x = RadioC.Text
+            Response = RadioC.Text
         ElseIf RadioD.Checked = True Then
-            x = RadioD.Text
+            Response = RadioD.Text
         End If
         ' Closed first: a handler that failed may have left it open, and Open would throw.
         Con.Close()
@@ -88,7 +88,7 @@ Public Class frmQnktc
         Cmd.Parameters.AddWithValue("qnno", CDbl(lblQnNo.Text))
         Dr = Cmd.ExecuteReader
         If Dr.Read Then
-            y = Dr.Item("Answer")
+            CorrectAnswer = Dr.Item("Answer")
             Dr.Close()
             Con.Close()
         Else
@@ -96,9 +96,9 @@ Public Class frmQnktc
             Con.Close()
         End If
         ' The chosen option's text is compared with the Answer column, not a letter, so Answer
-        ' must match one option's text exactly. If no question row is found, y stays Nothing and
-        ' the answer counts as wrong.
-        If y = x Then
+        ' must match one option's text exactly. If no question row is found, CorrectAnswer stays
+        ' Nothing and the answer counts as wrong.
+        If CorrectAnswer = Response Then
             lblScore.Text = Math.Round(lblScore.Text + 1, 2)
             lblResult.Visible = True
             lblAnswer1.Visible = False
@@ -112,7 +112,7 @@ Public Class frmQnktc
             lblResult.Visible = True
             lblAnswer1.Visible = True
             lblAnswer2.Visible = True
-            lblAnswer2.Text = y
+            lblAnswer2.Text = CorrectAnswer
             lblResult.ForeColor = Color.Red
             lblResult.Text = "You are Wrong"
         End If

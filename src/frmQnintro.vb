@@ -75,17 +75,17 @@ Public Class frmQnintro
     End Sub
   
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
-        ' ans1 stays Nothing only if no option is checked. btnGo is enabled only while one is
+        ' Response stays Nothing only if no option is checked. btnGo is enabled only while one is
         ' checked.
-        Dim ans1, ans2 As String
+        Dim Response, CorrectAnswer As String
         If RadioA.Checked = True Then
-            ans1 = RadioA.Text
+            Response = RadioA.Text
         ElseIf RadioB.Checked = True Then
-            ans1 = RadioB.Text
+            Response = RadioB.Text
         ElseIf RadioC.Checked = True Then
-            ans1 = RadioC.Text
+            Response = RadioC.Text
         ElseIf RadioD.Checked = True Then
-            ans1 = RadioD.Text
+            Response = RadioD.Text
         End If
        
         ' Closed first: a handler that failed may have left it open, and Open would throw.
@@ -98,7 +98,7 @@ Public Class frmQnintro
         Cmd.Parameters.AddWithValue("qnno", CDbl(lblQnNo.Text))
         Dr = Cmd.ExecuteReader
         If Dr.Read = True Then
-            ans2 = Dr.Item("Answer")
+            CorrectAnswer = Dr.Item("Answer")
             Dr.Close()
             Con.Close()
         Else
@@ -107,7 +107,7 @@ Public Class frmQnintro
         End If
         ' The match is on the full option text, so the Answer column must equal one of AnswerA to
         ' AnswerD exactly.
-        If ans2 = ans1 Then
+        If CorrectAnswer = Response Then
             ' Rounding keeps repeated 0.33 steps at two places. For example, 0 - 0.33 three times
             ' gives -0.99, and one right answer then gives 0.01. The score can go negative.
             lblScore.Text = Math.Round((lblScore.Text) + (1), 2)
@@ -121,7 +121,7 @@ Public Class frmQnintro
             lblResult.Visible = True
             lblAnswer1.Visible = True
             lblAnswer2.Visible = True
-            lblAnswer2.Text = ans2
+            lblAnswer2.Text = CorrectAnswer
             lblResult.ForeColor = Color.Red
             lblResult.Text = "You are Wrong"
         End If

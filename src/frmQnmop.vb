@@ -76,15 +76,15 @@ Public Class frmQnmop
     ''' question 100 moves the saved test on to the next one.
     ''' </summary>
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
-        Dim answerGiven, CorrectAnswer As String
+        Dim Response, CorrectAnswer As String
         If RadioA.Checked Then
-            answerGiven = RadioA.Text
+            Response = RadioA.Text
         ElseIf RadioB.Checked Then
-            answerGiven = RadioB.Text
+            Response = RadioB.Text
         ElseIf RadioC.Checked Then
-            answerGiven = RadioC.Text
+            Response = RadioC.Text
         ElseIf RadioD.Checked Then
-            answerGiven = RadioD.Text
+            Response = RadioD.Text
         End If
 
         ' Closed first: a handler that failed may have left it open, and Open would throw.
@@ -107,7 +107,7 @@ Public Class frmQnmop
 
         ' The comparison uses the option text, not a letter, so the Answer column must equal one
         ' option's text exactly.
-        If CorrectAnswer = answerGiven Then
+        If CorrectAnswer = Response Then
             ' The label text is converted to a number here. Rounding to 2 places keeps repeated
             ' -0.33 steps exact, e.g. three wrong answers give -0.99 rather than a value with
             ' float drift.

@@ -81,18 +81,18 @@ Public Class frmQuestions
 
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
         'get the answer that is marked correct or wrong and eliminate the questions  . show the correct answer if it is wrong
-        Dim Ans, QnAns As String
-        ' assign the selected Radional button answer to variable Ans
+        Dim Response, CorrectAnswer As String
+        ' assign the selected Radional button answer to variable Response
         If RadioA.Checked = True Then
-            Ans = RadioA.Text
+            Response = RadioA.Text
         ElseIf RadioB.Checked = True Then
-            Ans = RadioB.Text
+            Response = RadioB.Text
         ElseIf RadioC.Checked = True Then
-            Ans = RadioC.Text
+            Response = RadioC.Text
         ElseIf RadioD.Checked = True Then
-            Ans = RadioD.Text
+            Response = RadioD.Text
         End If
-        'assign the correct answer to variable QnAns
+        'assign the correct answer to variable CorrectAnswer
         ' Closed first: a handler that failed may have left it open, and Open would throw.
         Con.Close()
         Con.Open()
@@ -104,7 +104,7 @@ Public Class frmQuestions
         Dr = Cmd.ExecuteReader
         If Dr.Read() Then
 
-            QnAns = Dr("Answer")
+            CorrectAnswer = Dr("Answer")
             Dr.Close()
             Con.Close()
         Else
@@ -112,7 +112,7 @@ Public Class frmQuestions
             Con.Close()
         End If
         ' compare the two answers if they are correct .increase the score by 1
-        If QnAns = Ans Then
+        If CorrectAnswer = Response Then
             ' The label text is converted to Double for the sum. Rounding to 2 places keeps float
             ' residue such as 2.6699999 out of the label and the stored score.
             lblScore.Text = Math.Round(lblScore.Text + 1, 2)
@@ -127,7 +127,7 @@ Public Class frmQuestions
             lblResult.Visible = True
             lblAnswer1.Visible = True
             lblAnswer2.Visible = True
-            lblAnswer2.Text = QnAns
+            lblAnswer2.Text = CorrectAnswer
             lblResult.ForeColor = Color.Red
             lblResult.Text = "You are Wrong"
         End If
