@@ -328,10 +328,8 @@ Public Class frmQnktc
         ' to clear, so no prompt is shown.
         If lblQnNo.Text = 1 And lblMySlNo.Text = "1" Then
         Else
-            Dim y As String
-            y = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
-            ' 6 is the Yes result of MsgBox. No and Cancel both leave the test unchanged.
-            If y = 6 Then
+            ' Only Yes resets the test. No and Cancel both leave the test unchanged.
+            If MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test") = MsgBoxResult.Yes Then
                 ' Closed first: a handler that failed may have left it open, and Open would throw.
                 Con.Close()
                 Con.Open()

@@ -355,9 +355,7 @@ Public Class frmQnintro
         ' Clearing is offered once question 1 is answered (the saved position is past 1). Answering
         ' No or Cancel leaves both the data and the screen unchanged.
         If lblQnNo.Text <> 1 Or lblMySlNo.Text <> "1" Then
-            Dim reply As String
-            reply = MsgBox("It will clear the current Test and start from first Question." & Chr(10) & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
-            If reply = vbYes Then
+            If MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test") = MsgBoxResult.Yes Then
                 ' Closed first: a handler that failed may have left it open, and Open would throw.
                 Con.Close()
                 Con.Open()

@@ -336,10 +336,8 @@ Public Class frmQnkfc
       ' Clear is not offered on the first question before it is answered, since there is nothing
       ' to reset.
       If Not (lblQnNo.Text = 1 And lblMySlNo.Text = "1") Then
-         Dim Question As String
-         Question = MsgBox("It will clear the current Test and start from first Question." & Chr(10) & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
          ' Only Yes resets the test. No and Cancel leave the saved progress unchanged.
-         If Question = vbYes Then
+         If MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test") = MsgBoxResult.Yes Then
             ' Closed first: a handler that failed may have left it open, and Open would throw.
             Con.Close()
             Con.Open()

@@ -360,10 +360,8 @@ Public Class frmQnmop
         ' Clearing is offered away from question 1, or once it is answered (the saved position is
         ' past 1). The comparison with lblQnNo is numeric.
         If lblQnNo.Text <> 1 Or lblMySlNo.Text <> "1" Then
-            Dim msg As String
-            msg = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
-            ' 6 is the Yes result. No and Cancel leave the test unchanged.
-            If msg = 6 Then
+            ' Only Yes resets the test. No and Cancel leave the test unchanged.
+            If MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test") = MsgBoxResult.Yes Then
                 ' Closed first: a handler that failed may have left it open, and Open would throw.
                 Con.Close()
                 Con.Open()

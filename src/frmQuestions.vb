@@ -371,10 +371,8 @@ Public Class frmQuestions
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         ' Clear acts only once the user has answered question 1 (the saved position is past 1).
         If lblQnNo.Text <> 1 Or lblMySlNo.Text <> "1" Then
-            ' MsgBox returns a MsgBoxResult, stored in A as its numeric text. 6 is Yes, and No or
-            ' Cancel change nothing.
-            Dim A As String = MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test")
-            If A = 6 Then
+            ' Only Yes goes on. No or Cancel change nothing.
+            If MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test") = MsgBoxResult.Yes Then
                 ' Closed first: a handler that failed may have left it open, and Open would throw.
                 Con.Close()
                 Con.Open()
