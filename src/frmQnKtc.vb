@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Public Class frmQnktc
     Dim Con As New OleDbConnection(ConfigurationManager.ConnectionStrings("BrileNor").ConnectionString)
     Dim Cmd As New OleDbCommand
-    Dim Dr As OleDb.OleDbDataReader
+    Dim Dr As OleDbDataReader
 
     Private Sub frmQnktc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblResult.Visible = False
@@ -131,11 +131,11 @@ Public Class frmQnktc
             lblFinalScore2.Visible = True
             lblFinalScore2.Text = lblScore.Text
             Select Case cboTest.Text
-                Case Is = "Test1"
+                Case "Test1"
                     lblMyTest.Text = "Test2"
-                Case Is = "Test2"
+                Case "Test2"
                     lblMyTest.Text = "Test3"
-                Case Is = "Test3"
+                Case "Test3"
                     lblMyTest.Text = "Test1"
             End Select
             lblMySlNo.Text = 1
@@ -214,11 +214,11 @@ Public Class frmQnktc
             ' test's saved position instead of advancing lblQnNo.
             MsgBox("The question for this Test is over, You can continue with the next Test", MsgBoxStyle.Information, "Question Over...")
             Select Case cboTest.Text
-                Case Is = "Test1"
+                Case "Test1"
                     cboTest.Text = "Test2"
-                Case Is = "Test2"
+                Case "Test2"
                     cboTest.Text = "Test3"
-                Case Is = "Test3"
+                Case "Test3"
                     cboTest.Text = "Test1"
             End Select
         Else

@@ -110,14 +110,14 @@ Public Class frmQnintro
         If CorrectAnswer = Response Then
             ' Rounding keeps repeated 0.33 steps at two places. For example, 0 - 0.33 three times
             ' gives -0.99, and one right answer then gives 0.01. The score can go negative.
-            lblScore.Text = Math.Round((lblScore.Text) + (1), 2)
+            lblScore.Text = Math.Round(lblScore.Text + 1, 2)
             lblResult.Visible = True
             lblAnswer1.Visible = False
             lblAnswer2.Visible = False
             lblResult.ForeColor = Color.Blue
             lblResult.Text = "Your are Right"
         Else
-            lblScore.Text = Math.Round((lblScore.Text) - (0.33), 2)
+            lblScore.Text = Math.Round(lblScore.Text - 0.33, 2)
             lblResult.Visible = True
             lblAnswer1.Visible = True
             lblAnswer2.Visible = True
@@ -250,7 +250,7 @@ Public Class frmQnintro
 
             End Select
         Else
-            lblQnNo.Text = (lblQnNo.Text) + (1)
+            lblQnNo.Text = lblQnNo.Text + 1
             lblResult.Visible = False
             lblAnswer1.Visible = False
             lblAnswer2.Visible = False
