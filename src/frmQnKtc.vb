@@ -326,8 +326,7 @@ Public Class frmQnktc
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         ' On question 1 with nothing answered yet (the saved position is still 1) there is nothing
         ' to clear, so no prompt is shown.
-        If lblQnNo.Text = 1 And lblMySlNo.Text = "1" Then
-        Else
+        If Not (lblQnNo.Text = 1 And lblMySlNo.Text = "1") Then
             ' Only Yes resets the test. No and Cancel both leave the test unchanged.
             If MsgBox("It will clear the current Test and start from first Question." & vbLf & "Do You want to continue...?", MsgBoxStyle.YesNoCancel, "Clear the Test") = MsgBoxResult.Yes Then
                 ' Closed first: a handler that failed may have left it open, and Open would throw.
