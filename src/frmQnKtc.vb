@@ -67,7 +67,8 @@ Public Class frmQnktc
     End Sub
 
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
-        ' x is set only when an option is checked. btnGo is enabled only while one is checked.
+        ' Response is set only when an option is checked. btnGo is enabled only while one is
+        ' checked.
         Dim Response, CorrectAnswer As String
         If RadioA.Checked = True Then
             Response = RadioA.Text
